@@ -1,0 +1,52 @@
+Imports System.IO
+
+Public Class Form4
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Dim files As String()
+    Dim strdata1, strdata2 As String
+    files = file_search(Text_search_path.Text)
+    Dim searchHitIndex As Integer
+    Dim LenString As Integer
+    ListBox1.Items.Clear()
+    For Each data0 As String In files
+        ' Keeps the text after the last backslash. For example, "C:\work\a.dat" gives 8, so Mid
+        ' returns "a.dat".
+        searchHitIndex = InStrRev(data0, "\")
+        LenString = Len(data0)
+
+        strdata1 = (Mid(data0, searchHitIndex + 1, Len(data0) - searchHitIndex))
+        strdata2 = strdata1.Substring(Len(strdata1) - 4, 4)
+        ' The match is case-sensitive, so ".DAT" files are not listed.
+        If strdata2 = ".dat" Then
+            ListBox1.Items.Add(strdata1)
+        End If
+
+    Next
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Dim filename As String
+        If ListBox1.SelectedIndex >= 0 Then
+            ' The path is rebuilt from the text box as it is now, so editing it after a search
+            ' points to another folder.
+            filename = Text_search_path.Text & "\" & ListBox1.Items(ListBox1.SelectedIndex)
+            active_manual(filename)
+        Else
+            MsgBox("Please select the file.")
+        End If
+
+    End Sub
+
+    Private Sub Form4_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Replaces the designer's default path when the form loads.
+        Dim path = Directory.GetCurrentDirectory()
+
+        Text_search_path.Text = path
+
+    End Sub
+End Class
