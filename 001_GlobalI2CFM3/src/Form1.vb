@@ -21,7 +21,7 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' 現在のディレクトリを取得する
-        CurrentFolderName = Application.StartupPath
+        CurrentFolderName = System.IO.Directory.GetCurrentDirectory()
 
         ' 有効なソフトの表示
         ReDim Preserve SetComPortName(2)
@@ -374,6 +374,13 @@ Public Class Form1
 
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         ListBox1.Items.Clear()
+    End Sub
+
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Call com_port()
+        If com_select <> 9999 Then
+            Call firm_check()
+        End If
     End Sub
 
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

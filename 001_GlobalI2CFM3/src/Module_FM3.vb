@@ -264,6 +264,7 @@ Module Module_FM3
                 ReDim Preserve com_pattern(ii)
                 ' textに引数の値を追加する
                 com_pattern(ii) = line
+                ii = ii + 1
             End If
 
             ' もう一行読み込む
@@ -273,7 +274,7 @@ Module Module_FM3
         sr.Close()
 
         Dim ii0 As Integer
-        For ii0 = 0 To ii
+        For ii0 = 0 To ii - 1
             Form1.ListBox1.Items.Add(com_pattern(ii0))
         Next
 
@@ -388,10 +389,10 @@ Module Module_FM3
 
         'COM端子マージ
         If Form1.Check_debug_mode.Checked = False Then
-            FM3_Control_NewCOM.com_port()
+            FM3_Control.com_port()
         End If
         ' A com_select of 9999 is taken as no board found; nothing is sent.
-        If FM3_Control_NewCOM.com_select = 9999 Then
+        If FM3_Control.com_select = 9999 Then
             MsgBox("The connection with ""Micro Controler"" cannot be confirmed." & vbLf & "Please confirm the connection. ")
             Exit Sub
         End If
@@ -418,7 +419,7 @@ Module Module_FM3
         'SLAVEアドレス：書き込みモード偶数
         If Local_Function.hex2dec(Form1.Label_slave_waddress.Text) Mod 2 = 0 Then
             Form1.Label_write_ack.Text = ""
-            writeData = FM3_Control_NewCOM.i2c_write_w1(slave_waddress, word1, word2)
+            writeData = FM3_Control.i2c_write_w1(slave_waddress, word1, word2)
 
 
             '色変更
@@ -445,7 +446,7 @@ Module Module_FM3
         Form1.Label_read_ack.Text = ""
         ' The reply is split as "data,ack". It must hold a comma, because ss(1) needs a second
         ' field.
-        ss = Split(FM3_Control_NewCOM.i2c_read_w1(slave_waddress, word1), ",")
+        ss = Split(FM3_Control.i2c_read_w1(slave_waddress, word1), ",")
         Form1.Label_read_data.Text = Local_Function.bin2hex(ss(0), 2)
 
         writeData = ss(1)
