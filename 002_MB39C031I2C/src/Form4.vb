@@ -16,9 +16,9 @@ Public Class Form4
         For Each file In file_a
 
             'フォルダーパスがあれば、切り離す
-            s_right = InStrRev(file, "\")
+            s_right = InStrRev(file, Path.DirectorySeparatorChar)
             s_left = Len(file)
-            ' With no backslash InStrRev gives 0, so the whole string is kept as the name.
+            ' With no separator InStrRev gives 0, so the whole string is kept as the name.
             strright = Mid(file, s_right + 1, Len(file) - s_right)
 
             'ファイル名のみから、拡張子取得

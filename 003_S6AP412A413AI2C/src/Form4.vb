@@ -10,9 +10,9 @@ Public Class Form4
     Dim LenString As Integer
     ListBox1.Items.Clear()
     For Each data0 As String In files
-        ' Keeps the text after the last backslash. For example, "C:\work\a.dat" gives 8, so Mid
-        ' returns "a.dat".
-        searchHitIndex = InStrRev(data0, "\")
+        ' Keeps the text after the last directory separator. For example, "C:\work\a.dat" gives 8,
+        ' so Mid returns "a.dat".
+        searchHitIndex = InStrRev(data0, Path.DirectorySeparatorChar)
         LenString = Len(data0)
 
         strdata1 = (Mid(data0, searchHitIndex + 1, Len(data0) - searchHitIndex))

@@ -1,0 +1,112 @@
+' Test helpers. Ui runs the tools' windows on one UI thread for all tests and answers their
+' modal message boxes, keeping each text in Messages. A Bench gives a test a fresh working folder
+' with the board stand-in behind a pseudo-terminal linked there as COM5, its stderr (each command
+' the tool sent) in board.log.
+Public Module Ui
+
+    Public ReadOnly Messages As New List(Of String)
+    Private host As Control
+    Private ReadOnly answered As New List(Of Form)
+
+    ''' <summary>Runs action on the UI thread and waits for it; its failure fails the test.</summary>
+    Public Sub Run(ByVal action As Action)
+        Dim failure As Exception = Nothing
+        If host Is Nothing Then start()
+        host.Invoke(New MethodInvoker(Sub()
+                                          Try
+                                              action()
+                                          Catch ex As Exception
+                                              failure = ex
+                                          End Try
+                                      End Sub))
+        If failure IsNot Nothing Then Throw New Exception("on the UI thread: " & failure.Message, failure)
+    End Sub
+
+    Private Sub start()
+        Dim ready As New Threading.ManualResetEvent(False)
+        Dim thread As New Threading.Thread(Sub()
+                                               Dim closer As New Timer() With {.Interval = 50}
+                                               host = New Control()
+                                               host.CreateControl()
+                                               AddHandler closer.Tick, AddressOf answer_message_boxes
+                                               closer.Start()
+                                               ready.Set()
+                                               Application.Run()
+                                           End Sub)
+        thread.IsBackground = True
+        thread.SetApartmentState(Threading.ApartmentState.STA)
+        thread.Start()
+        ready.WaitOne()
+    End Sub
+
+    Private Sub answer_message_boxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If box.GetType().Name = "MessageBoxForm" And Not answered.Contains(box) Then
+                answered.Add(box)
+                Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                box.Close()
+            End If
+        Next
+    End Sub
+
+End Module
+
+Public Class Bench
+    Implements IDisposable
+
+    Public ReadOnly Folder As String
+    Private ReadOnly socat As Process
+
+    ''' <summary>
+    ''' Closes every open window, then starts in a new working folder the board answering the given
+    ''' 7-bit slave addresses ("" answers all); with Nothing there is no board and no port.
+    ''' </summary>
+    Public Sub New(ByVal slaves As String)
+        Folder = IO.Path.Combine(IO.Path.GetTempPath(), "i2c-tests", Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Folder)
+        IO.Directory.SetCurrentDirectory(Folder)
+        Ui.Run(Sub()
+                   For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                       window.Dispose()
+                   Next
+               End Sub)
+        Ui.Messages.Clear()
+        If slaves Is Nothing Then Return
+
+        socat = Process.Start(New ProcessStartInfo("bash", "-c 'exec socat pty,raw,echo=0,link=COM5 EXEC:""mono " &
+                                                   IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Board.exe") & " " & slaves &
+                                                   """ 2>board.log'") With {.UseShellExecute = False, .WorkingDirectory = Folder})
+        Do Until IO.File.Exists(IO.Path.Combine(Folder, "COM5"))
+            Threading.Thread.Sleep(50)
+        Loop
+        ' The board is up once it has logged a command.
+        Using port As New IO.FileStream(IO.Path.Combine(Folder, "COM5"), IO.FileMode.Open, IO.FileAccess.Write)
+            port.Write(Text.Encoding.ASCII.GetBytes("IDN?" & vbCr), 0, 5)
+        End Using
+        Do Until Log.Contains("IDN?")
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>The commands the board has received, one per line.</summary>
+    Public ReadOnly Property Log As String
+        Get
+            Using reader As New IO.StreamReader(New IO.FileStream(IO.Path.Combine(Folder, "board.log"), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
+                Return reader.ReadToEnd().Replace(vbCr, "")
+            End Using
+        End Get
+    End Property
+
+    ''' <summary>Runs action on the UI thread and then lets the windows repaint.</summary>
+    Public Sub Run(ByVal action As Action)
+        Ui.Run(action)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If socat IsNot Nothing AndAlso Not socat.HasExited Then
+            socat.Kill()
+            socat.WaitForExit()
+        End If
+    End Sub
+
+End Class
