@@ -27,7 +27,7 @@ Public Module Ui
         Dim thread As New Threading.Thread(Sub()
                                                Dim closer As New Timer() With {.Interval = 50}
                                                host = New Control()
-                                               host.CreateControl()
+                                               host.Handle.ToString()
                                                AddHandler closer.Tick, AddressOf answer_message_boxes
                                                closer.Start()
                                                ready.Set()
@@ -76,14 +76,18 @@ Public Class Bench
         socat = Process.Start(New ProcessStartInfo("bash", "-c 'exec socat pty,raw,echo=0,link=COM5 EXEC:""mono " &
                                                    IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Board.exe") & " " & slaves &
                                                    """ 2>board.log'") With {.UseShellExecute = False, .WorkingDirectory = Folder})
-        Do Until IO.File.Exists(IO.Path.Combine(Folder, "COM5"))
-            Threading.Thread.Sleep(50)
-        Loop
+        wait_for(Function() IO.File.Exists(IO.Path.Combine(Folder, "COM5")))
         ' The board is up once it has logged a command.
         Using port As New IO.FileStream(IO.Path.Combine(Folder, "COM5"), IO.FileMode.Open, IO.FileAccess.Write)
             port.Write(Text.Encoding.ASCII.GetBytes("IDN?" & vbCr), 0, 5)
         End Using
-        Do Until Log.Contains("IDN?")
+        wait_for(Function() Log.Contains("IDN?"))
+    End Sub
+
+    Private Shared Sub wait_for(ByVal condition As Func(Of Boolean))
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        Do Until condition()
+            If watch.Elapsed.TotalSeconds > 30 Then Throw New TimeoutException("the board stand-in did not start")
             Threading.Thread.Sleep(50)
         Loop
     End Sub
@@ -97,7 +101,17 @@ Public Class Bench
         End Get
     End Property
 
-    ''' <summary>Runs action on the UI thread and then lets the windows repaint.</summary>
+    ''' <summary>Asserts that the board has received these commands one after another.</summary>
+    Public Sub Received(ByVal ParamArray commands As String())
+        Dim expected As String = String.Join(vbLf, commands) & vbLf
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        Do Until Log.Contains(expected) Or watch.Elapsed.TotalSeconds > 5
+            Threading.Thread.Sleep(50)
+        Loop
+        Assert.Contains(expected, Log)
+    End Sub
+
+    ''' <summary>Runs action on the UI thread.</summary>
     Public Sub Run(ByVal action As Action)
         Ui.Run(action)
     End Sub
