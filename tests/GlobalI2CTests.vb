@@ -210,6 +210,22 @@ Public Class GlobalI2CTests
     End Sub
 
     <Fact>
+    Public Sub Load_of_a_missing_pattern_file_says_so_and_keeps_the_list()
+        Using bench As New Bench("2E")
+            bench.Run(Sub()
+                          Main.Show()
+                          Main.ListBox1.Items.Add("5C,01,11")
+                          Main.Button12.PerformClick()
+                          Dialog.Text_file_name.Text = "missing.dat"
+                          Dialog.Button1.PerformClick()
+                          Assert.Equal({"5C,01,11"}, Commands())
+                          Assert.False(Application.OpenForms.Cast(Of Form)().Any(Function(window) TypeOf window Is Global_I2C_FM3.Form2))
+                      End Sub)
+            Assert.Equal({"ファイルは存在しません"}, Ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Pattern_files_reload_move_and_load_when_active()
         Using bench As New Bench("2E")
             IO.File.WriteAllLines("a.dat", {"5C,01,11"})

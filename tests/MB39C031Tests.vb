@@ -245,4 +245,16 @@ Public Class MB39C031Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Test_dialog_asks_for_a_file_when_none_is_selected()
+        Using bench As New Bench("2E")
+            bench.Run(Sub()
+                          Main.Show()
+                          MB39C031_I2C.My.Forms.Form4.Show()
+                          MB39C031_I2C.My.Forms.Form4.Button1.PerformClick()
+                      End Sub)
+            Assert.Equal({"Please select the file."}, Ui.Messages)
+        End Using
+    End Sub
+
 End Class
