@@ -15,7 +15,7 @@ esac
 dotnet build -nologo -v q "$root/stubs/board/Board.vbproj" >&2
 dotnet build -nologo -v q "$root/$project.vbproj" >&2
 
-socat pty,raw,echo=0,link=COM5 EXEC:"mono $root/stubs/board/bin/Debug/net48/Board.exe $slaves" &
+socat pty,raw,echo=0,link=COM5 EXEC:"mono $root/stubs/board/bin/Debug/net48/Board.exe${slaves:+ $slaves}" &
 board=$!
 trap 'kill $board 2>/dev/null' EXIT
 while [ ! -e COM5 ]; do sleep 0.1; done
