@@ -111,7 +111,7 @@ Public Class Bench
         If slaves Is Nothing Then Return
 
         socat = Process.Start(New ProcessStartInfo("bash", "-c 'exec socat pty,raw,echo=0,link=COM5 EXEC:""mono " &
-                                                   IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Board.exe") & " " & slaves &
+                                                   IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Board.exe") & (" " & slaves).TrimEnd() &
                                                    """ 2>board.log'") With {.UseShellExecute = False, .WorkingDirectory = Folder})
         wait_for(Function() IO.File.Exists(IO.Path.Combine(Folder, "COM5")))
         ' The board is up once it has logged a command.

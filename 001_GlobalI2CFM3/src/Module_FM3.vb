@@ -173,7 +173,7 @@ Module Module_FM3
     ''' </summary>
     Public Sub check_app()
         ' 既に起動しているかをチェック
-        Dim ps() As Process = Process.GetProcesses()
+        Dim ps() As Process = Process.GetProcessesByName(Process.GetCurrentProcess().ProcessName)
         Dim cp As Process = Process.GetCurrentProcess()
         Dim counter As Integer = 0
         Dim text As String = String.Empty

@@ -15,7 +15,7 @@ Module Module_FM3
     Public Sub check_app()
         ' プロセスの取得
         Dim ps As System.Diagnostics.Process() = _
-            System.Diagnostics.Process.GetProcesses()
+            System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess().ProcessName)
         Dim ps_me As System.Diagnostics.Process = _
             System.Diagnostics.Process.GetCurrentProcess()
 

@@ -17,7 +17,7 @@ Module Module_FM3
     ' 二重起動のチェック
     Public Sub check_app()
         Dim ps As System.Diagnostics.Process() = _
-            System.Diagnostics.Process.GetProcesses()
+            System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess().ProcessName)
         Dim ps_me As System.Diagnostics.Process = _
             System.Diagnostics.Process.GetCurrentProcess()
 
