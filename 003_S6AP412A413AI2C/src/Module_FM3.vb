@@ -5,7 +5,6 @@ Module Module_FM3
     ''' init_save and active_manual.
     ''' </summary>
     Public check_file As String
-    Public Const check_appli_name As String = "S6AP412A_413A_I2C"
 
     ''' <summary>
     ''' Chip and type of the settings file as "chip-code", e.g. "413-07A"; default_type selects
@@ -14,32 +13,20 @@ Module Module_FM3
     Public MB_default_type As String = ""
 
 
-    ' 二重起動のチェック
+    ' 二重起動のチェック: another copy running ends every copy, this one included
     Public Sub check_app()
-        Dim ps As System.Diagnostics.Process() = _
-            System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess().ProcessName)
-        Dim ps_me As System.Diagnostics.Process = _
-            System.Diagnostics.Process.GetCurrentProcess()
-
-        Dim c As Integer = 0
-        Dim s As String
+        Dim ps_me As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess()
+        Dim ps As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcessesByName(ps_me.ProcessName)
         Dim proc1 As String = String.Empty
-        For Each p As System.Diagnostics.Process In ps
-            If p.ProcessName = ps_me.ProcessName Then
-                c += 1
-                proc1 += c & ":" & p.ProcessName & System.Environment.NewLine
-            End If
-        Next
-        s = "This application has already operated.  " & vbLf & _
-             proc1 & vbLf & _
-             "Please reactivate !!"
 
-        If c > 1 Then
-            MsgBox(s)
+        For c As Integer = 1 To ps.Length
+            proc1 += c & ":" & ps(c - 1).ProcessName & System.Environment.NewLine
+        Next
+
+        If ps.Length > 1 Then
+            MsgBox("This application has already operated.  " & vbLf & proc1 & vbLf & "Please reactivate !!")
             For Each p As System.Diagnostics.Process In ps
-                If p.ProcessName = ps_me.ProcessName Then
-                    p.Kill()
-                End If
+                p.Kill()
             Next
         End If
 
