@@ -174,7 +174,10 @@ Public Class S6AP412ATests
                           Main.Check_dd3_level.Checked = True
                           Main.Check_pfm.Checked = True
                           Main.Check_dd2_on.Checked = True
+                          Main.Radio_mbselect2.Checked = True
+                          Main.Check_dd4_soft.Checked = True
                           Main.Button4.PerformClick()
+                          Assert.False(Main.Check_dd4_soft.Checked)
                           Assert.False(Main.Check_dd3_level.Checked)
                           Assert.False(Main.Combo_dd3_level.Enabled)
                           Assert.False(Main.Check_pfm.Checked)

@@ -134,13 +134,16 @@ Module Default_main
         Form1.Check_dd1_level.Checked = False
         Form1.Check_dd2_level.Checked = False
         Form1.Check_dd3_level.Checked = False
+        Form1.Check_dd4_level.Checked = False
         Form1.Check_dd1_soft.Checked = False
         Form1.Check_dd2_soft.Checked = False
         Form1.Check_dd3_soft.Checked = False
+        Form1.Check_dd4_soft.Checked = False
         Form1.Check_pfm.Checked = False
         Form1.Check_dd1_on.Checked = False
         Form1.Check_dd2_on.Checked = False
         Form1.Check_dd3_on.Checked = False
+        Form1.Check_dd4_on.Checked = False
     End Sub
 
     ''' <summary>
