@@ -96,9 +96,10 @@ Public Class Bench
 
     ''' <summary>
     ''' Closes every open window, then starts in a new working folder the board answering the given
-    ''' 7-bit slave addresses ("" answers all); with Nothing there is no board and no port.
+    ''' 7-bit slave addresses ("" answers all); with Nothing there is no board and no port. A bash
+    ''' script given as board answers in its place.
     ''' </summary>
-    Public Sub New(ByVal slaves As String)
+    Public Sub New(ByVal slaves As String, Optional ByVal board_script As String = Nothing)
         Folder = IO.Path.Combine(IO.Path.GetTempPath(), "i2c-tests", Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Folder)
         IO.Directory.SetCurrentDirectory(Folder)
@@ -110,8 +111,9 @@ Public Class Bench
         Ui.Messages.Clear()
         If slaves Is Nothing Then Return
 
-        socat = Process.Start(New ProcessStartInfo("bash", "-c 'exec socat pty,raw,echo=0,link=COM5 EXEC:""mono " &
-                                                   IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Board.exe") & (" " & slaves).TrimEnd() &
+        If board_script IsNot Nothing Then IO.File.WriteAllText(IO.Path.Combine(Folder, "board.sh"), board_script)
+        socat = Process.Start(New ProcessStartInfo("bash", "-c 'exec socat pty,raw,echo=0,link=COM5 EXEC:""" &
+                                                   If(board_script Is Nothing, "mono " & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Board.exe") & (" " & slaves).TrimEnd(), "bash board.sh") &
                                                    """ 2>board.log'") With {.UseShellExecute = False, .WorkingDirectory = Folder})
         wait_for(Function() IO.File.Exists(IO.Path.Combine(Folder, "COM5")))
         ' The board is up once it has logged a command.

@@ -41,6 +41,15 @@ Public Class MB39C031Tests
     End Sub
 
     <Fact>
+    Public Sub Start_with_a_version_reply_without_its_date_reports_the_board_unconfirmed()
+        Using bench As New Bench("", "while IFS= read -r -d $'\r' command; do echo ""$command"" >&2; printf 'Ver 1.00.00\r\n'; done")
+            bench.Run(Sub() Main.Show())
+            bench.Run(Sub() Assert.Equal("Firmware : 0.00.00 (xxx,xx,xxxx)", Main.Label_firm_version.Text))
+            Assert.Equal({"FM3 Communication Error !"}, Ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Settings_give_the_register_codes_address_and_enabled_rows()
         Using bench As New Bench("2E")
             bench.Run(Sub()
@@ -165,6 +174,7 @@ Public Class MB39C031Tests
                           Main.Combo_type_select.Text = "MB39C031-442"
                           Main.Check_addsel.Checked = True
                           Main.Combo_ldo_soft.Text = " 4.5mS"
+                          Main.Radio_dd2_pfm.Checked = True
                           Main.Button5.PerformClick()
                           Main.Dispose()
                       End Sub)
@@ -174,6 +184,8 @@ Public Class MB39C031Tests
                           Assert.Equal("MB39C031-442", Main.Combo_type_select.Text)
                           Assert.Equal("1.30V", Main.Combo_dd1_level.Text)
                           Assert.Equal(" 4.5mS", Main.Combo_ldo_soft.Text)
+                          Assert.True(Main.Radio_dd2_pfm.Checked)
+                          Assert.Equal("00000010", Main.Label_write_pfm.Text)
                           Assert.Equal("0101111", Main.Label_slave.Text)
                       End Sub)
         End Using
@@ -190,8 +202,12 @@ Public Class MB39C031Tests
                           Assert.Equal("SIL Virtual Communications Port (COM5)", Main.Combo_comport.Text)
                           Main.Combo_comport.SelectedIndex = 0
                           Assert.Equal(3, MB39C031_I2C.FM3_Control.com_select)
+                          MB39C031_I2C.My.Forms.Form2.Show()
+                          MB39C031_I2C.My.Forms.Form2.Button1.PerformClick()
                       End Sub)
             Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(bench.Log, "VER\?").Count)
+            Assert.DoesNotContain("P3A", bench.Log)
+            Assert.Equal(4, Ui.Messages.Count)
         End Using
     End Sub
 
@@ -231,6 +247,7 @@ Public Class MB39C031Tests
     Public Sub Test_dialog_lists_the_scripts_by_name_and_runs_one()
         Using bench As New Bench("2E")
             IO.File.WriteAllLines("script.dat", {"ADDSEL,0", "W,02,03", "W,30,04", "I2C", "WAIT,10", "CLR", "#,end"})
+            IO.File.WriteAllText("ab", "")
             bench.Run(Sub()
                           Main.Show()
                           MB39C031_I2C.My.Forms.Form4.Show()

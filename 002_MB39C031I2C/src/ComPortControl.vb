@@ -28,7 +28,12 @@ Public Class ComPortControl
         VertualComPort.ReadTimeout = 100
 
         If Not VertualComPort.IsOpen() Then
-            VertualComPort.Open()
+            Try
+                VertualComPort.Open()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "FM3 ComPortControl Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Ret = False
+            End Try
         End If
 
         Return Ret

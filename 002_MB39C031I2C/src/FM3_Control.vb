@@ -159,9 +159,9 @@ Module FM3_Control
         Call Local_Common.Sleep(200)
         ComPortControl.Read(rec_data)
 
-        If InStr(rec_data, "Ver") Then
+        If rec_data Like "*Ver?*(*)*" Then
             ' The version is the text between "Ver" plus one character and "(". The date is the
-            ' text inside the parentheses.
+            ' text inside the parentheses. A reply without them leaves the label as it was.
             ver_pos = InStr(rec_data, "Ver") + 4
             date_pos = InStr(rec_data, "(")
             ver_posf = InStr(rec_data, ")")

@@ -1,6 +1,7 @@
 Imports System.IO
 
 Public Class Form4
+    Private searched_path As String
 
     'ファイルサーチ（Button3）
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -12,6 +13,7 @@ Public Class Form4
 
         'ファイル数チェック
         file_a = file_search(Text_search_path.Text)
+        searched_path = Text_search_path.Text
         ListBox1.Items.Clear()
         For Each file In file_a
 
@@ -22,7 +24,7 @@ Public Class Form4
             strright = Mid(file, s_right + 1, Len(file) - s_right)
 
             'ファイル名のみから、拡張子取得
-            strleft = strright.Substring(Len(strright) - 4, 4)
+            strleft = Strings.Right(strright, 4)
 
             '拡張子チェック dat
             If strleft = ".dat" Then
@@ -46,9 +48,8 @@ Public Class Form4
             Return
         End If
 
-        ' Rebuilds the path from the current box text, so editing the box after a search points at
-        ' another folder.
-        File_list = Text_search_path.Text + "\" & ListBox1.Items.Item(ListBox1.SelectedIndex)
+        ' The listed names are joined to the folder of the last search, not to the box as it is now.
+        File_list = searched_path + "\" & ListBox1.Items.Item(ListBox1.SelectedIndex)
         active_manual(File_list)
 
     End Sub

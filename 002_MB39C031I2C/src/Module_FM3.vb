@@ -158,20 +158,20 @@ Module Module_FM3
             End If
 
             If data_array(0) = "DD1_PFM" Then
-                ' The radio buttons get their caption text from the file, not their checked state.
-                Form1.Radio_dd1_pfm.Text = data_array(1)
+                ' The radio buttons get their checked state from the file, as init_save writes it.
+                Form1.Radio_dd1_pfm.Checked = CBool(data_array(1))
             End If
 
             If data_array(0) = "DD1_PWM" Then
-                Form1.Radio_dd1_pwm.Text = data_array(1)
+                Form1.Radio_dd1_pwm.Checked = CBool(data_array(1))
             End If
 
             If data_array(0) = "DD2_PFM" Then
-                Form1.Radio_dd2_pfm.Text = data_array(1)
+                Form1.Radio_dd2_pfm.Checked = CBool(data_array(1))
             End If
 
             If data_array(0) = "DD2_PWM" Then
-                Form1.Radio_dd2_pwm.Text = data_array(1)
+                Form1.Radio_dd2_pwm.Checked = CBool(data_array(1))
             End If
 
             If data_array(0) = "ADDSEL" Then
@@ -213,10 +213,10 @@ Module Module_FM3
         sw.WriteLine("DD2_SOFT:" + Form1.Combo_dd2_soft.Text)
         sw.WriteLine("LDO_SOFT:" + Form1.Combo_ldo_soft.Text)
         sw.WriteLine("*PFM/PWM <-> Full PWM (20h)")
-        sw.WriteLine("DD1_PFM:" + Form1.Radio_dd1_pfm.Text)
-        sw.WriteLine("DD1_PWM:" + Form1.Radio_dd1_pwm.Text)
-        sw.WriteLine("DD2_PFM:" + Form1.Radio_dd2_pfm.Text)
-        sw.WriteLine("DD2_PWM:" + Form1.Radio_dd2_pwm.Text)
+        sw.WriteLine("DD1_PFM:" & CStr(Form1.Radio_dd1_pfm.Checked))
+        sw.WriteLine("DD1_PWM:" & CStr(Form1.Radio_dd1_pwm.Checked))
+        sw.WriteLine("DD2_PFM:" & CStr(Form1.Radio_dd2_pfm.Checked))
+        sw.WriteLine("DD2_PWM:" & CStr(Form1.Radio_dd2_pwm.Checked))
         sw.Close()
     End Sub
 

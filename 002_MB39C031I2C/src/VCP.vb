@@ -138,7 +138,7 @@ Public Class VCP
 		portName = SerialPort.GetPortNames()
 
 		If Mode = SearchMode.DeviceName Then
-			' Port names are matched as substrings of the WMI names, such as "... (COM5)".
+			' Port names are matched in parentheses within the WMI names, such as "... (COM5)".
 			targetPortName = FindComPortFromKey()
 		Else
 			targetPortName = SearchName
@@ -148,7 +148,7 @@ Public Class VCP
 		'--- ポート名検索ループ
 		For i = portName.Length - 1 To 0 Step -1
 			'登録されているポート名が一致したら、シリアルポートを開く
-			If targetPortName.Contains(portName(i)) = True Then
+			If targetPortName.Contains("(" & portName(i) & ")") = True Or targetPortName = portName(i) Then
 				Exit For
 			End If
 		Next
@@ -284,7 +284,7 @@ Public Class VCP
 			Next
 			'--- 文字列に変換
 			Recievstr = System.Text.Encoding.GetEncoding(932).GetString(receivedata)
-			Recievstr.Trim()
+			Recievstr = Recievstr.Trim()
 		Else
 			' With no data, Recievstr is left unchanged.
 			ret = False

@@ -49,10 +49,10 @@ Module module1a
         sr2.WriteLine("LDO_SOFT:" + Form1.Combo_ldo_soft.Text)
 
         sr2.WriteLine("*PFM/PWM <-> Full PWM (20h)")
-        sr2.WriteLine("DD1_PFM:" + Form1.Radio_dd1_pfm.Text)
-        sr2.WriteLine("DD1_PWM:" + Form1.Radio_dd1_pwm.Text)
-        sr2.WriteLine("DD2_PFM:" + Form1.Radio_dd2_pfm.Text)
-        sr2.WriteLine("DD2_PWM:" + Form1.Radio_dd2_pwm.Text)
+        sr2.WriteLine("DD1_PFM:" & Form1.Radio_dd1_pfm.Checked)
+        sr2.WriteLine("DD1_PWM:" & Form1.Radio_dd1_pwm.Checked)
+        sr2.WriteLine("DD2_PFM:" & Form1.Radio_dd2_pfm.Checked)
+        sr2.WriteLine("DD2_PWM:" & Form1.Radio_dd2_pwm.Checked)
         sr2.Close()
     End Sub
 End Module
