@@ -168,8 +168,10 @@ Public Class S6AP412ATests
             bench.Run(Sub()
                           Main.Show()
                           Main.Combo_dd1_level.Text = "1.32V"
+                          Main.Radio_dd1_pfm.Checked = True
                           Main.Button3.PerformClick()
                           Assert.Equal("1.00V", Main.Combo_dd1_level.Text)
+                          Assert.Equal("00000000", Main.Label_write_pfm.Text)
 
                           Main.Check_dd3_level.Checked = True
                           Main.Check_pfm.Checked = True
@@ -261,6 +263,7 @@ Public Class S6AP412ATests
     Public Sub Test_dialog_lists_the_scripts_by_name_and_runs_one()
         Using bench As New Bench("2C")
             IO.File.WriteAllLines("script.dat", {"W,02,03", "I2C", "WAIT,10", "CLR", "#,end"})
+            IO.File.WriteAllText("ab", "")
             bench.Run(Sub()
                           Main.Show()
                           Main.Button5.PerformClick()
@@ -273,6 +276,23 @@ Public Class S6AP412ATests
                       End Sub)
             bench.Received("W2C0203", "R2C02")
             Assert.Contains("Communication Finish!!", Ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Test_dialog_stops_at_a_data_field_that_is_not_hex()
+        Using bench As New Bench("2C")
+            IO.File.WriteAllLines("script.dat", {"W,20,01 ", "I2C"})
+            bench.Run(Sub()
+                          Main.Show()
+                          Main.Button5.PerformClick()
+                          S6AP412A_413A_I2C.My.Forms.Form4.Show()
+                          S6AP412A_413A_I2C.My.Forms.Form4.Button3.PerformClick()
+                          S6AP412A_413A_I2C.My.Forms.Form4.ListBox1.SelectedIndex = 0
+                      End Sub)
+            Dim failure As Exception = Assert.ThrowsAny(Of Exception)(Sub() bench.Run(Sub() S6AP412A_413A_I2C.My.Forms.Form4.Button1.PerformClick()))
+            Assert.IsType(Of FormatException)(failure.InnerException)
+            Assert.DoesNotContain("W2C20", bench.Log)
         End Using
     End Sub
 

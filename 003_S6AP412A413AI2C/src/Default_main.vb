@@ -120,6 +120,7 @@ Module Default_main
         set_dd3_pfm = 0
         set_dd4_pfm = 0
         default_pfm2(set_dd1_pfm, set_dd2_pfm, set_dd3_pfm, set_dd4_pfm)
+        default_pfm(set_dd1_pfm, set_dd2_pfm, set_dd3_pfm, set_dd4_pfm)
 
         '-----緊急停止は書き込み、読み取りなし----------
 
@@ -813,8 +814,8 @@ Module Default_main
     '**************************************************************
     Private Sub default_check_dim()
 
-        ReDim Form1.combo_level(2)            'コンボの配列
-        ReDim Form1.combo_soft(2)
+        ReDim Form1.combo_level(3)            'コンボの配列
+        ReDim Form1.combo_soft(3)
         ReDim Form1.check_on(48)
         ReDim Form1.Label_write(48)
         ReDim Form1.Label_read(48)
@@ -823,7 +824,7 @@ Module Default_main
         Form1.combo_level(0) = Form1.Combo_dd1_level
         Form1.combo_level(1) = Form1.Combo_dd2_level
         Form1.combo_level(2) = Form1.Combo_dd3_level
-        Form1.combo_level(3) = Form1.Combo_dd3_level
+        Form1.combo_level(3) = Form1.Combo_dd4_level
 
         '---ソフトアップを振り当てる---
         Form1.combo_soft(0) = Form1.Combo_dd1_soft

@@ -177,7 +177,7 @@ Module FM3_Control
         ComPortControl.Write("VER?")
         Sleep(200)
         ComPortControl.Read(read_data)
-        If InStr(read_data, "Ver") <> 0 Then
+        If read_data Like "*Ver?*(*)*" Then
             tmp_int = InStr(read_data, "Ver") + 4
             str1 = InStr(read_data, "(")
             str2 = InStr(read_data, ")")
@@ -199,8 +199,9 @@ Module FM3_Control
         temp_com = Form1.Combo_comport.Text
         temp_port1 = InStr(Form1.Combo_comport.Text, "COM")
         temp_port2 = InStr(Form1.Combo_comport.Text, ")")
-        ' Takes the digits between "COM" and ")", so "USB Serial (COM5)" gives 5; Val yields 0 if
-        ' no digits are there.
+        If temp_port2 = 0 Then temp_port2 = Len(Form1.Combo_comport.Text) + 1
+        ' Takes the digits between "COM" and ")" or the end, so "USB Serial (COM5)" gives 5 and
+        ' "COM3" gives 3; Val yields 0 if no digits are there.
         com_select = Val(Mid(Form1.Combo_comport.Text, temp_port1 + 3, temp_port2 - (temp_port1 + 3)))
     End Sub
     Public Sub com_port()

@@ -1,11 +1,13 @@
 Imports System.IO
 
 Public Class Form4
+    Private searched_path As String
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
     Dim files As String()
     Dim strdata1, strdata2 As String
     files = file_search(Text_search_path.Text)
+    searched_path = Text_search_path.Text
     Dim searchHitIndex As Integer
     Dim LenString As Integer
     ListBox1.Items.Clear()
@@ -16,7 +18,7 @@ Public Class Form4
         LenString = Len(data0)
 
         strdata1 = (Mid(data0, searchHitIndex + 1, Len(data0) - searchHitIndex))
-        strdata2 = strdata1.Substring(Len(strdata1) - 4, 4)
+        strdata2 = Strings.Right(strdata1, 4)
         ' The match is case-sensitive, so ".DAT" files are not listed.
         If strdata2 = ".dat" Then
             ListBox1.Items.Add(strdata1)
@@ -32,9 +34,8 @@ Public Class Form4
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim filename As String
         If ListBox1.SelectedIndex >= 0 Then
-            ' The path is rebuilt from the text box as it is now, so editing it after a search
-            ' points to another folder.
-            filename = Text_search_path.Text & "\" & ListBox1.Items(ListBox1.SelectedIndex)
+            ' The listed name is joined to the folder of the last search, not to the box as it is now.
+            filename = searched_path & "\" & ListBox1.Items(ListBox1.SelectedIndex)
             active_manual(filename)
         Else
             MsgBox("Please select the file.")

@@ -119,9 +119,10 @@ Module Local_Function
         Return_value = 0                                                        ' 戻り値を初期化
 
         ' The leftmost character gets weight 16^(Length-1), and letters are accepted in either
-        ' case. Example: "1F" gives 16 + 15 = 31.
+        ' case. Example: "1F" gives 16 + 15 = 31. Any other character, even a space, throws.
         For ii = Length To 1 Step -1                                            ' 16進数の各桁についてのループ
             ToCheck = Mid(Value, Length - ii + 1, 1)                            ' 16進数文字の抽出
+            If Not Uri.IsHexDigit(CChar(ToCheck)) Then Throw New FormatException("""" & Value & """ is not a hexadecimal number.")
             ' ０～９の場合
             If ToCheck >= "0" And ToCheck <= "9" Then Calc = Val(ToCheck)
             ' Ａ～Ｆの場合
