@@ -102,7 +102,7 @@ Public Class Form1
 
 #Region "Combo_level Control"
     Private Sub Combo_dd1_level_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd1_level.SelectedIndexChanged
-        Dim k As Integer, bin As Object
+        Dim k As Integer
 
         ' The position k of the matching table entry is the register code, not the displayed text.
         ' It is written to the label 8 digits wide. If nothing matches, the label is left as it
@@ -110,35 +110,32 @@ Public Class Form1
         For k = 0 To 15
 
             If (Combo_dd1_level.Text = Default_main.default_dd1_level(k)) Then
-                bin = Local_Function.DEC2BIN(k, 8)
-                Label_write_dd1_level.Text = CStr(bin)
+                Label_write_dd1_level.Text = Local_Function.DEC2BIN(k, 8)
                 Exit For
             End If
         Next
     End Sub
 
     Private Sub Combo_dd2_level_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd2_level.SelectedIndexChanged
-        Dim k As Integer, bin As Object
+        Dim k As Integer
 
         For k = 0 To 15
 
             If (Combo_dd2_level.Text = Default_main.default_dd2_level(k)) Then
-                bin = Local_Function.DEC2BIN(k, 8)
-                Label_write_dd2_level.Text = CStr(bin)
+                Label_write_dd2_level.Text = Local_Function.DEC2BIN(k, 8)
                 Exit For
             End If
         Next
     End Sub
 
     Private Sub Combo_ldo_level_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_ldo_level.SelectedIndexChanged
-        Dim k As Integer, bin As Object
+        Dim k As Integer
 
         ' The LDO level table is searched over only four entries, 0 to 3.
         For k = 0 To 3
 
             If (Combo_ldo_level.Text = Default_main.default_ldo_level(k)) Then
-                bin = Local_Function.DEC2BIN(k, 8)
-                Label_write_ldo_level.Text = CStr(bin)
+                Label_write_ldo_level.Text = Local_Function.DEC2BIN(k, 8)
                 Exit For
             End If
         Next
@@ -149,40 +146,37 @@ Public Class Form1
 #Region "Combo_soft Control"
 
     Private Sub Combo_dd1_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd1_soft.SelectedIndexChanged
-        Dim k As Integer, bin As Object
+        Dim k As Integer
 
         For k = 0 To 15
 
             If (Combo_dd1_soft.Text = Default_main.default_dd1_soft(k)) Then
-                bin = Local_Function.DEC2BIN(k, 8)
-                Label_write_dd1_soft.Text = CStr(bin)
+                Label_write_dd1_soft.Text = Local_Function.DEC2BIN(k, 8)
                 Exit For
             End If
         Next
     End Sub
 
     Private Sub Combo_dd2_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd2_soft.SelectedIndexChanged
-        Dim k As Integer, bin As Object
+        Dim k As Integer
 
         For k = 0 To 15
 
             If (Combo_dd2_soft.Text = Default_main.default_dd2_soft(k)) Then
-                bin = Local_Function.DEC2BIN(k, 8)
-                Label_write_dd2_soft.Text = CStr(bin)
+                Label_write_dd2_soft.Text = Local_Function.DEC2BIN(k, 8)
                 Exit For
             End If
         Next
     End Sub
 
     Private Sub Combo_ldo_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_ldo_soft.SelectedIndexChanged
-        Dim k As Integer, bin As Object
+        Dim k As Integer
 
         ' The LDO soft-start table is searched over 16 entries, unlike the LDO level table.
         For k = 0 To 15
 
             If (Combo_ldo_soft.Text = Default_main.default_ldo_soft(k)) Then
-                bin = Local_Function.DEC2BIN(k, 8)
-                Label_write_ldo_soft.Text = CStr(bin)
+                Label_write_ldo_soft.Text = Local_Function.DEC2BIN(k, 8)
                 Exit For
             End If
         Next

@@ -890,10 +890,8 @@ Module Module_FM3
                                      ByVal data1_hex As String) As Object
 
         Dim str_write1 As String
-        Dim write_data As Object
         str_write1 = "ST - " & slave_hex & "h - " & register_hex & "h -" & data1_hex & "h - SP"
-        write_data = str_write1
-        Return write_data
+        Return str_write1
 
     End Function
 

@@ -19,7 +19,7 @@ Public Class VCP
 		Dim timer As Long
 		' Waits in 10 ms steps and rounds up, so 25 becomes 30 ms (0, 10, 20). Zero or negative
 		' waits not at all. DoEvents keeps the form responsive during the wait.
-		For timer = 0L To (CType(mSec, Long) - 1) Step 10L
+		For timer = 0L To mSec - 1 Step 10L
 			Sleep(10)
 			DoEvents()
 		Next

@@ -219,16 +219,16 @@ Module FM3_Control
         Form1.Combo_comport.Text = ""
 
         For Each objItem In colItems
-            Form1.Combo_comport.Items.Add(CStr(CType(objItem, Object).Caption))
-            If (InStr(CType(objItem, Object).Caption, "FSEU Virtual Communications Port") <> 0) Or
-            (InStr(CType(objItem, Object).Caption, "SIL Virtual Communications Port") <> 0) Or
-            (InStr(CType(objItem, Object).Caption, "Spansion Virtual Communications Port") <> 0) Then
+            Form1.Combo_comport.Items.Add(CStr(objItem.Caption))
+            If (InStr(objItem.Caption, "FSEU Virtual Communications Port") <> 0) Or
+            (InStr(objItem.Caption, "SIL Virtual Communications Port") <> 0) Or
+            (InStr(objItem.Caption, "Spansion Virtual Communications Port") <> 0) Then
                 ' When several ports match, the last one listed becomes the suggestion.
-                suggested_port = CType(objItem, Object).Caption
+                suggested_port = objItem.Caption
             End If
 
-            str1 = str1 & "NAME      : " & CStr(CType(objItem, Object).Caption) & _
-            vbCrLf & "Device-ID : " & CStr(CType(objItem, Object).DeviceID) & _
+            str1 = str1 & "NAME      : " & CStr(objItem.Caption) & _
+            vbCrLf & "Device-ID : " & CStr(objItem.DeviceID) & _
             vbCrLf & "Type      : " & objItem.ProviderType & _
             vbCrLf & vbCrLf
         Next

@@ -6,7 +6,7 @@ Partial Public Class Form1
 
     'Type select 2
     Private Sub Combo_type_select2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_type_select2.SelectedIndexChanged
-        Dim i As Integer = 0, j As String
+        Dim i As Integer = 0
 
         'Main set type using table
         For i = 0 To n_type2 Step 1
@@ -21,9 +21,8 @@ Partial Public Class Form1
         ' case leaves the levels from the previous selection. The last character picks dd4: 8
         ' gives 10, 9 gives 15, A gives 20 and B gives 25. For example "02B" gives dd1 10, dd2 6,
         ' dd3 5 and dd4 25.
-        j = Combo_type_select2.Text
         'Base Level
-        Select Case j
+        Select Case Combo_type_select2.Text
             Case "018"
                 set_dd1_level = 10
                 set_dd2_level = 3

@@ -115,7 +115,6 @@ Partial Public Class Form1
     Private Sub Combo_dd1_level_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd1_level.SelectedIndexChanged
 
         Dim i As Integer = 0
-        Dim data As Object
 
         ' The position of the chosen text in default_dd1_level is the register code, e.g. entry 10
         ' is written as "00001010". The loop bound must match the table length (32 here, 16 for
@@ -123,9 +122,7 @@ Partial Public Class Form1
         For i = 0 To 31
             If Combo_dd1_level.Text = default_dd1_level(i) Then
 
-                data = dec2bin(i, 8)
-
-                Label_write_dd1_level.Text = data
+                Label_write_dd1_level.Text = dec2bin(i, 8)
 
                 Exit For
             End If
@@ -139,15 +136,12 @@ Partial Public Class Form1
 
 
         Dim i As Integer = 0
-        Dim data As Object
 
         ' default_dd2_level has 16 entries, so only indexes 0 to 15 are searched.
         For i = 0 To 15
             If Combo_dd2_level.Text = default_dd2_level(i) Then
 
-                data = dec2bin(i, 8)
-
-                Label_write_dd2_level.Text = data
+                Label_write_dd2_level.Text = dec2bin(i, 8)
 
 
                 Exit For
@@ -160,15 +154,12 @@ Partial Public Class Form1
     Private Sub Combo_dd3_level_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd3_level.SelectedIndexChanged
 
         Dim i As Integer = 0
-        Dim data As Object
 
         ' default_dd3_level has 8 entries, so only indexes 0 to 7 are searched.
         For i = 0 To 7
             If Combo_dd3_level.Text = default_dd3_level(i) Then
 
-                data = dec2bin(i, 8)
-
-                Label_write_dd3_level.Text = data
+                Label_write_dd3_level.Text = dec2bin(i, 8)
 
 
                 Exit For
@@ -181,14 +172,11 @@ Partial Public Class Form1
     Private Sub Combo_dd4_level_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd4_level.SelectedIndexChanged
 
         Dim i As Integer = 0
-        Dim data As Object
 
         For i = 0 To 31
             If Combo_dd4_level.Text = default_dd4_level(i) Then
 
-                data = dec2bin(i, 8)
-
-                Label_write_dd4_level.Text = data
+                Label_write_dd4_level.Text = dec2bin(i, 8)
 
 
                 Exit For
@@ -201,16 +189,13 @@ Partial Public Class Form1
     Private Sub Combo_dd1_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd1_soft.SelectedIndexChanged
 
         Dim i As Integer = 0
-        Dim data As Object
 
         ' Each soft-start table has 16 entries, and the matching index goes out as 8 binary
         ' digits.
         For i = 0 To 15
             If Combo_dd1_soft.Text = default_dd1_soft(i) Then
 
-                data = dec2bin(i, 8)
-
-                Label_write_dd1_soft.Text = data
+                Label_write_dd1_soft.Text = dec2bin(i, 8)
 
 
                 Exit For
@@ -222,14 +207,11 @@ Partial Public Class Form1
     Private Sub Combo_dd2_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd2_soft.SelectedIndexChanged
 
         Dim i As Integer = 0
-        Dim data As Object
 
         For i = 0 To 15
             If Combo_dd2_soft.Text = default_dd2_soft(i) Then
 
-                data = dec2bin(i, 8)
-
-                Label_write_dd2_soft.Text = data
+                Label_write_dd2_soft.Text = dec2bin(i, 8)
 
 
                 Exit For
@@ -241,14 +223,11 @@ Partial Public Class Form1
     Private Sub Combo_dd3_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd3_soft.SelectedIndexChanged
 
         Dim i As Integer = 0
-        Dim data As Object
 
         For i = 0 To 15
             If Combo_dd3_soft.Text = default_dd3_soft(i) Then
 
-                data = dec2bin(i, 8)
-
-                Label_write_dd3_soft.Text = data
+                Label_write_dd3_soft.Text = dec2bin(i, 8)
 
 
                 Exit For
@@ -260,14 +239,11 @@ Partial Public Class Form1
     Private Sub Combo_dd4_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd4_soft.SelectedIndexChanged
 
         Dim i As Integer = 0
-        Dim data As Object
 
         For i = 0 To 15
             If Combo_dd4_soft.Text = default_dd4_soft(i) Then
 
-                data = dec2bin(i, 8)
-
-                Label_write_dd4_soft.Text = data
+                Label_write_dd4_soft.Text = dec2bin(i, 8)
 
 
                 Exit For
