@@ -107,7 +107,7 @@ Public Class Form1
         ' The position k of the matching table entry is the register code, not the displayed text.
         ' It is written to the label 8 digits wide. If nothing matches, the label is left as it
         ' was.
-        For k = 0 To 15
+        For k = 0 To Default_main.n_dd1_level
 
             If (Combo_dd1_level.Text = Default_main.default_dd1_level(k)) Then
                 Label_write_dd1_level.Text = Local_Function.DEC2BIN(k, 8)
@@ -119,7 +119,7 @@ Public Class Form1
     Private Sub Combo_dd2_level_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd2_level.SelectedIndexChanged
         Dim k As Integer
 
-        For k = 0 To 15
+        For k = 0 To Default_main.n_dd2_level
 
             If (Combo_dd2_level.Text = Default_main.default_dd2_level(k)) Then
                 Label_write_dd2_level.Text = Local_Function.DEC2BIN(k, 8)
@@ -132,7 +132,7 @@ Public Class Form1
         Dim k As Integer
 
         ' The LDO level table is searched over only four entries, 0 to 3.
-        For k = 0 To 3
+        For k = 0 To Default_main.n_ldo_level
 
             If (Combo_ldo_level.Text = Default_main.default_ldo_level(k)) Then
                 Label_write_ldo_level.Text = Local_Function.DEC2BIN(k, 8)
@@ -148,7 +148,7 @@ Public Class Form1
     Private Sub Combo_dd1_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd1_soft.SelectedIndexChanged
         Dim k As Integer
 
-        For k = 0 To 15
+        For k = 0 To Default_main.n_dd1_soft
 
             If (Combo_dd1_soft.Text = Default_main.default_dd1_soft(k)) Then
                 Label_write_dd1_soft.Text = Local_Function.DEC2BIN(k, 8)
@@ -160,7 +160,7 @@ Public Class Form1
     Private Sub Combo_dd2_soft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_dd2_soft.SelectedIndexChanged
         Dim k As Integer
 
-        For k = 0 To 15
+        For k = 0 To Default_main.n_dd2_soft
 
             If (Combo_dd2_soft.Text = Default_main.default_dd2_soft(k)) Then
                 Label_write_dd2_soft.Text = Local_Function.DEC2BIN(k, 8)
@@ -173,7 +173,7 @@ Public Class Form1
         Dim k As Integer
 
         ' The LDO soft-start table is searched over 16 entries, unlike the LDO level table.
-        For k = 0 To 15
+        For k = 0 To Default_main.n_ldo_soft
 
             If (Combo_ldo_soft.Text = Default_main.default_ldo_soft(k)) Then
                 Label_write_ldo_soft.Text = Local_Function.DEC2BIN(k, 8)
@@ -211,7 +211,7 @@ Public Class Form1
         Dim k As Integer
 
         ' If no entry of the 32-entry table matches, set_type keeps its previous value.
-        For k = 0 To 31
+        For k = 0 To Default_main.n_type
 
             If (Combo_type_select.Text = Default_main.default_type_select(k)) Then
                 Default_main.set_type = k
@@ -318,7 +318,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        ' com_select is not reset here, so a port kept from before still counts as found.
+        ' com_port sets com_select to 9999 first, so the firmware check runs only for a port it finds.
         FM3_Control.com_port()
         If FM3_Control.com_select <> 9999 Then FM3_Control.firm_check()
     End Sub

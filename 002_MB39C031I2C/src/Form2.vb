@@ -8,38 +8,38 @@ Public Class Form2
 
         'led control
         If (Check_led102.Checked = True) Then
-            Call FM3_Control.led_control(&H1, &H1)
+            Call FM3_Control.led_control(1, 1)
         End If
 
         If (Check_led102.Checked = False) Then
-            Call FM3_Control.led_control(&H1, &H0)
+            Call FM3_Control.led_control(1, 0)
         End If
 
         'led control
         If (Check_led103.Checked = True) Then
-            Call FM3_Control.led_control(&H2, &H1)
+            Call FM3_Control.led_control(2, 1)
         End If
 
         If (Check_led103.Checked = False) Then
-            Call FM3_Control.led_control(&H2, &H0)
+            Call FM3_Control.led_control(2, 0)
         End If
 
         'led control
         If (Check_led104.Checked = True) Then
-            Call FM3_Control.led_control(&H3, &H1)
+            Call FM3_Control.led_control(3, 1)
         End If
 
         If (Check_led104.Checked = False) Then
-            Call FM3_Control.led_control(&H3, &H0)
+            Call FM3_Control.led_control(3, 0)
         End If
 
         'led control
         If (Check_led105.Checked = True) Then
-            Call FM3_Control.led_control(&H4, &H1)
+            Call FM3_Control.led_control(4, 1)
         End If
 
         If (Check_led105.Checked = False) Then
-            Call FM3_Control.led_control(&H4, &H0)
+            Call FM3_Control.led_control(4, 0)
         End If
     End Sub
 
@@ -49,7 +49,7 @@ Public Class Form2
         'led control
         For i = 1 To 4
 
-            Call FM3_Control.led_control(i, &H0)
+            Call FM3_Control.led_control(i, 0)
 
         Next i
     End Sub
@@ -66,28 +66,28 @@ Public Class Form2
         If (Radio_led102.Checked = True) Then
             ' The repeat count goes before the wait time, the reverse of the on-screen order. If
             ' no radio button is checked, nothing blinks.
-            Call FM3_Control.led_brink(&H1, dialogime, whiletime)
+            Call FM3_Control.led_brink(1, dialogime, whiletime)
         End If
 
         If (Radio_led103.Checked = True) Then
-            Call FM3_Control.led_brink(&H2, dialogime, whiletime)
+            Call FM3_Control.led_brink(2, dialogime, whiletime)
         End If
 
         If (Radio_led104.Checked = True) Then
-            Call FM3_Control.led_brink(&H3, dialogime, whiletime)
+            Call FM3_Control.led_brink(3, dialogime, whiletime)
         End If
 
         If (Radio_led105.Checked = True) Then
-            Call FM3_Control.led_brink(&H4, dialogime, whiletime)
+            Call FM3_Control.led_brink(4, dialogime, whiletime)
         End If
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' All LEDs are switched off before Close so none stay lit after the dialog is gone.
-        Call FM3_Control.led_control(&H1, &H0)
-        Call FM3_Control.led_control(&H2, &H0)
-        Call FM3_Control.led_control(&H3, &H0)
-        Call FM3_Control.led_control(&H4, &H0)
+        Call FM3_Control.led_control(1, 0)
+        Call FM3_Control.led_control(2, 0)
+        Call FM3_Control.led_control(3, 0)
+        Call FM3_Control.led_control(4, 0)
         Me.Close()
     End Sub
 End Class

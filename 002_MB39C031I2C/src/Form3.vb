@@ -18,13 +18,13 @@ Public Class Form3
             Form1.Check_dd1_on.Checked = True
             Form1.Check_dd1_level.Checked = True
             ' Reads indices 0 to 15, so the table needs at least 16 entries.
-            For i = 0 To 15
+            For i = 0 To n_dd1_level
                 DoEvents()
                 Form1.Combo_dd1_level.Text = default_dd1_level(i)
                 '設定値、書込み
                 i2c_write()
                 ' There is no pause after the last write, so the finish message follows at once.
-                If i < 15 Then
+                If i < n_dd1_level Then
                     Sleep(wait_time)
                 End If
             Next i
@@ -33,12 +33,12 @@ Public Class Form3
         If Radio_check_dd2v.Checked = True Then
             Form1.Check_dd2_on.Checked = True
             Form1.Check_dd2_level.Checked = True
-            For i = 0 To 15
+            For i = 0 To n_dd2_level
                 DoEvents()
                 Form1.Combo_dd2_level.Text = default_dd2_level(i)
                 '設定値、書込み
                 i2c_write()
-                If i < 15 Then
+                If i < n_dd2_level Then
                     Sleep(wait_time)
                 End If
             Next i
@@ -48,12 +48,12 @@ Public Class Form3
             Form1.Check_ldo_on.Checked = True
             Form1.Check_ldo_level.Checked = True
             ' The LDO voltage table is stepped through 4 entries only.
-            For i = 0 To 3
+            For i = 0 To n_ldo_level
                 DoEvents()
                 Form1.Combo_ldo_level.Text = default_ldo_level(i)
                 '設定値、書込み
                 i2c_write()
-                If i < 3 Then
+                If i < n_ldo_level Then
                     Sleep(wait_time)
                 End If
             Next i
@@ -61,7 +61,7 @@ Public Class Form3
 
         If Radio_check_dd1s.Checked = True Then
             Form1.Check_dd1_soft.Checked = True
-            For i = 0 To 15
+            For i = 0 To n_dd1_soft
                 DoEvents()
                 ' Each soft-start value is written with the output on, then off, so every start-up
                 ' begins from off. On is set again here because the previous pass cleared it.
@@ -74,7 +74,7 @@ Public Class Form3
                 Form1.Check_dd1_on.Checked = False
                 '設定値、書込み
                 i2c_write()
-                If i < 15 Then
+                If i < n_dd1_soft Then
                     Sleep(wait_time * 10)
                 End If
             Next i
@@ -82,7 +82,7 @@ Public Class Form3
 
         If Radio_check_dd2s.Checked = True Then
             Form1.Check_dd2_soft.Checked = True
-            For i = 0 To 15
+            For i = 0 To n_dd2_soft
                 DoEvents()
                 Form1.Check_dd2_on.Checked = True
                 Form1.Combo_dd2_soft.Text = default_dd2_soft(i)
@@ -92,7 +92,7 @@ Public Class Form3
                 Form1.Check_dd2_on.Checked = False
                 '設定値、書込み
                 i2c_write()
-                If i < 15 Then
+                If i < n_dd2_soft Then
                     Sleep(wait_time * 10)
                 End If
             Next i
@@ -100,7 +100,7 @@ Public Class Form3
 
         If Radio_check_ldos.Checked = True Then
             Form1.Check_ldo_soft.Checked = True
-            For i = 0 To 15
+            For i = 0 To n_ldo_soft
                 DoEvents()
                 Form1.Check_ldo_on.Checked = True
                 Form1.Combo_ldo_soft.Text = default_ldo_soft(i)
@@ -110,7 +110,7 @@ Public Class Form3
                 Form1.Check_ldo_on.Checked = False
                 '設定値、書込み
                 i2c_write()
-                If i < 15 Then
+                If i < n_ldo_soft Then
                     Sleep(wait_time * 10)
                 End If
             Next i

@@ -372,7 +372,7 @@ Module Default_main
         For index = 0 To n_dd3_soft
             Form1.Combo_dd3_soft.Items.Add(default_dd3_soft(index))
         Next
-        For index = 0 To n_dd3_soft
+        For index = 0 To n_dd4_soft
             Form1.Combo_dd4_soft.Items.Add(default_dd4_soft(index))
         Next
 
@@ -621,7 +621,7 @@ Module Default_main
                 Form1.Combo_type_select.Items.Add(default_type_select(index))
             Next
             If MB_default_tupe_array(0) = "412" Then
-                For index = 0 To 11
+                For index = 0 To n_type
                     If default_type_select(index) = MB_default_tupe_array(1) Then
                         number = index
                     End If
@@ -714,7 +714,7 @@ Module Default_main
 
             set_number = 5
             If MB_default_tupe_array(0) = "" Then '初回起動
-                For index = 0 To 11
+                For index = 0 To n_type
                 Next
             End If
         End If

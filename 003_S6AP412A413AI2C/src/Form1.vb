@@ -10,15 +10,15 @@ Partial Public Class Form1
         ' means this is the only running copy.
         appCount = UBound(System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName))
 
-        ' &H270F means no port has been chosen yet; com_port is expected to replace it, and
+        ' 9999 means no port has been chosen yet; com_port is expected to replace it, and
         ' firm_check only runs if it did.
-        com_select = &H270F
+        com_select = 9999
 
         '                      ===== select COMM ======
         com_port()
 
         '                      ===== check firmware for restoration ======
-        If com_select <> &H270F Then
+        If com_select <> 9999 Then
             firm_check()
         End If
 
@@ -43,7 +43,7 @@ Partial Public Class Form1
 
         ' Starts on the first variant index before the default tables and combos are filled and
         ' set_default runs.
-        set_type = &H0
+        set_type = 0
 
         default_table()
         default_type()
@@ -117,9 +117,9 @@ Partial Public Class Form1
         Dim i As Integer = 0
 
         ' The position of the chosen text in default_dd1_level is the register code, e.g. entry 10
-        ' is written as "00001010". The loop bound must match the table length (32 here, 16 for
-        ' dd2, 8 for dd3). If nothing matches, the label keeps its previous value.
-        For i = 0 To 31
+        ' is written as "00001010". The loop runs to the table's last index. If nothing matches,
+        ' the label keeps its previous value.
+        For i = 0 To n_dd1_level
             If Combo_dd1_level.Text = default_dd1_level(i) Then
 
                 Label_write_dd1_level.Text = dec2bin(i, 8)
@@ -138,7 +138,7 @@ Partial Public Class Form1
         Dim i As Integer = 0
 
         ' default_dd2_level has 16 entries, so only indexes 0 to 15 are searched.
-        For i = 0 To 15
+        For i = 0 To n_dd2_level
             If Combo_dd2_level.Text = default_dd2_level(i) Then
 
                 Label_write_dd2_level.Text = dec2bin(i, 8)
@@ -156,7 +156,7 @@ Partial Public Class Form1
         Dim i As Integer = 0
 
         ' default_dd3_level has 8 entries, so only indexes 0 to 7 are searched.
-        For i = 0 To 7
+        For i = 0 To n_dd3_level
             If Combo_dd3_level.Text = default_dd3_level(i) Then
 
                 Label_write_dd3_level.Text = dec2bin(i, 8)
@@ -173,7 +173,7 @@ Partial Public Class Form1
 
         Dim i As Integer = 0
 
-        For i = 0 To 31
+        For i = 0 To n_dd4_level
             If Combo_dd4_level.Text = default_dd4_level(i) Then
 
                 Label_write_dd4_level.Text = dec2bin(i, 8)
@@ -192,7 +192,7 @@ Partial Public Class Form1
 
         ' Each soft-start table has 16 entries, and the matching index goes out as 8 binary
         ' digits.
-        For i = 0 To 15
+        For i = 0 To n_dd1_soft
             If Combo_dd1_soft.Text = default_dd1_soft(i) Then
 
                 Label_write_dd1_soft.Text = dec2bin(i, 8)
@@ -208,7 +208,7 @@ Partial Public Class Form1
 
         Dim i As Integer = 0
 
-        For i = 0 To 15
+        For i = 0 To n_dd2_soft
             If Combo_dd2_soft.Text = default_dd2_soft(i) Then
 
                 Label_write_dd2_soft.Text = dec2bin(i, 8)
@@ -224,7 +224,7 @@ Partial Public Class Form1
 
         Dim i As Integer = 0
 
-        For i = 0 To 15
+        For i = 0 To n_dd3_soft
             If Combo_dd3_soft.Text = default_dd3_soft(i) Then
 
                 Label_write_dd3_soft.Text = dec2bin(i, 8)
@@ -240,7 +240,7 @@ Partial Public Class Form1
 
         Dim i As Integer = 0
 
-        For i = 0 To 15
+        For i = 0 To n_dd4_soft
             If Combo_dd4_soft.Text = default_dd4_soft(i) Then
 
                 Label_write_dd4_soft.Text = dec2bin(i, 8)

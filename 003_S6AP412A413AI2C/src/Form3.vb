@@ -58,7 +58,7 @@ Public Class Form3
             ' Each code is written with the output on and held 20 s, then written again with the
             ' output off and held 20 s. Sixteen codes with 31 pauses of 20 s take about 10 min 20
             ' s.
-            For dd1_soft = 0 To 15
+            For dd1_soft = 0 To n_dd1_soft
                 Application.DoEvents()
                 Form1.Check_dd1_on.Checked = True
                 Form1.Combo_dd1_soft.Text = default_dd1_soft(dd1_soft)
@@ -66,14 +66,14 @@ Public Class Form3
                 Local_Common.Sleep(wait_time * 10)
                 Form1.Check_dd1_on.Checked = False
                 i2c_write()
-                If dd1_soft < 15 Then
+                If dd1_soft < n_dd1_soft Then
                     Local_Common.Sleep(wait_time * 10)
                 End If
             Next
         End If
         If Radio_check_dd2s.Checked = True Then
             Form1.Check_dd2_soft.Checked = True
-            For dd2_soft = 0 To 15
+            For dd2_soft = 0 To n_dd2_soft
                 Application.DoEvents()
                 Form1.Check_dd2_on.Checked = True
                 Form1.Combo_dd2_soft.Text = default_dd2_soft(dd2_soft)
@@ -81,14 +81,14 @@ Public Class Form3
                 Local_Common.Sleep(wait_time * 10)
                 Form1.Check_dd2_on.Checked = False
                 i2c_write()
-                If dd2_soft < 15 Then
+                If dd2_soft < n_dd2_soft Then
                     Local_Common.Sleep(wait_time * 10)
                 End If
             Next
         End If
         If Radio_check_dd3s.Checked = True Then
             Form1.Check_dd3_soft.Checked = True
-            For dd3_soft = 0 To 15
+            For dd3_soft = 0 To n_dd3_soft
                 Application.DoEvents()
                 Form1.Check_dd3_on.Checked = True
                 Form1.Combo_dd3_soft.Text = default_dd3_soft(dd3_soft)
@@ -96,7 +96,7 @@ Public Class Form3
                 Local_Common.Sleep(wait_time * 10)
                 Form1.Check_dd3_on.Checked = False
                 i2c_write()
-                If dd3_soft < 15 Then
+                If dd3_soft < n_dd3_soft Then
                     Local_Common.Sleep(wait_time * 10)
                 End If
             Next
