@@ -38,7 +38,7 @@ Public Class Form1
 
         ' ======================================================
         ' ***** SERIAL COMMUNICATION SELECT [COM1 - COM256]
-        Dim com_selnum As Integer = UBound(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName))
+        Dim process_count As Integer = UBound(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName))
 
         ' 9999 marks "no port chosen"; firm_check is skipped unless com_port replaces it.
         com_select = 9999

@@ -44,14 +44,14 @@ Module FM3_Control
 
     Public Function i2c_read_w1(slave As String, REG As String)
         Dim n_check_ack As Integer
-        Dim rec_data, check_ack, after_data As String
+        Dim rec_data, data_bits, after_data As String
         Dim temp_data As String
         Dim timewait As Integer
 
 
         timewait = 200 '200,500 ms
         after_data = ""
-        check_ack = ""
+        data_bits = ""
         rec_data = ""
 
 
@@ -73,9 +73,9 @@ Module FM3_Control
             ' expanded to eight binary digits. Without "Data" in the reply this part stays empty,
             ' so the result starts with ",".
             n_check_ack = InStr(rec_data, "Data") + 5
-            check_ack = Mid(rec_data, n_check_ack + 2, 2)
+            data_bits = Mid(rec_data, n_check_ack + 2, 2)
 
-            check_ack = HEX2BIN(check_ack, 8)
+            data_bits = HEX2BIN(data_bits, 8)
         End If
 
         If InStr(rec_data, "ACK:") <> 0 Then
@@ -84,7 +84,7 @@ Module FM3_Control
         End If
 
 
-        i2c_read_w1 = check_ack + "," + after_data
+        i2c_read_w1 = data_bits + "," + after_data
 
     End Function
 

@@ -254,7 +254,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Check_adsel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_addsel.CheckedChanged
+    Private Sub Check_addsel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_addsel.CheckedChanged
         ' ADDSEL chooses between two slave addresses that differ only in the last bit.
         If Check_addsel.Checked = True Then
             Label_slave.Text = "0101111"

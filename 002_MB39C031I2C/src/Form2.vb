@@ -55,30 +55,30 @@ Public Class Form2
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim dialogime As Integer  'execute repert
-        Dim whiletime As Integer  'blink time (mS)
+        Dim blink_count As Integer  'execute repert
+        Dim blink_time As Integer  'blink time (mS)
 
         ' Val reads only the leading number and gives 0 for empty or non-numeric text, e.g.
         ' "300ms" gives 300.
-        dialogime = Val(Text_ledrep.Text)
-        whiletime = Val(Text_led_wait.Text)
+        blink_count = Val(Text_ledrep.Text)
+        blink_time = Val(Text_led_wait.Text)
 
         If (Radio_led102.Checked = True) Then
             ' The repeat count goes before the wait time, the reverse of the on-screen order. If
             ' no radio button is checked, nothing blinks.
-            Call FM3_Control.led_brink(1, dialogime, whiletime)
+            Call FM3_Control.led_brink(1, blink_count, blink_time)
         End If
 
         If (Radio_led103.Checked = True) Then
-            Call FM3_Control.led_brink(2, dialogime, whiletime)
+            Call FM3_Control.led_brink(2, blink_count, blink_time)
         End If
 
         If (Radio_led104.Checked = True) Then
-            Call FM3_Control.led_brink(3, dialogime, whiletime)
+            Call FM3_Control.led_brink(3, blink_count, blink_time)
         End If
 
         If (Radio_led105.Checked = True) Then
-            Call FM3_Control.led_brink(4, dialogime, whiletime)
+            Call FM3_Control.led_brink(4, blink_count, blink_time)
         End If
     End Sub
 

@@ -6,8 +6,8 @@ Public Class Form4
     'ファイルサーチ（Button3）
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim file_a(), file As String
-        Dim strright As String
-        Dim strleft As String
+        Dim file_name As String
+        Dim extension As String
         Dim s_right As Integer
         Dim s_left As Integer
 
@@ -21,14 +21,14 @@ Public Class Form4
             s_right = InStrRev(file, Path.DirectorySeparatorChar)
             s_left = Len(file)
             ' With no separator InStrRev gives 0, so the whole string is kept as the name.
-            strright = Mid(file, s_right + 1, Len(file) - s_right)
+            file_name = Mid(file, s_right + 1, Len(file) - s_right)
 
             'ファイル名のみから、拡張子取得
-            strleft = Strings.Right(strright, 4)
+            extension = Strings.Right(file_name, 4)
 
             '拡張子チェック dat
-            If strleft = ".dat" Then
-                ListBox1.Items.Add(strright)
+            If extension = ".dat" Then
+                ListBox1.Items.Add(file_name)
             End If
         Next file
 

@@ -21,11 +21,11 @@ Module Manual_Check
     ''' </summary>
     Sub active_manual(ByVal test_file As String)
 
-        Dim types As Object
+        Dim fields As Object
         Dim com_array() As String
         Dim line As String
-        Dim array_row As Integer
-        Dim array_column As Integer
+        Dim field_count As Integer
+        Dim line_count As Integer
         Dim rep_count As Integer
         Dim file_data As StreamReader
 
@@ -33,19 +33,18 @@ Module Manual_Check
         Dim temp_regi As String
         Dim temp_data As String
 
-        array_row = 0
-        array_column = 0
+        field_count = 0
+        line_count = 0
 
         ' The file is read as Shift-JIS so that Japanese text in script lines decodes.
         file_data = New StreamReader(test_file, System.Text.Encoding.GetEncoding("Shift-JIS"))
         line = file_data.ReadLine()
 
         Do Until IsNothing(line)
-            ' Lines are stored from index 1, and index 0 stays empty. array_column ends as the
-            ' line count.
-            array_column += 1
-            ReDim Preserve com_array(array_column)
-            com_array(array_column) = line
+            ' Lines are stored from index 1, and index 0 stays empty.
+            line_count += 1
+            ReDim Preserve com_array(line_count)
+            com_array(line_count) = line
 
             line = file_data.ReadLine()
         Loop
@@ -69,19 +68,19 @@ Module Manual_Check
                 Sleep(CInt(Form4.Text_rep_wait.Text))
             End If
 
-            For jj As Integer = 1 To array_column
+            For jj As Integer = 1 To line_count
 
                 Application.DoEvents()
 
-                types = Split(com_array(jj), ",")
+                fields = Split(com_array(jj), ",")
 
                 ' real_code is resized to this line's field count and used from index 1. An empty
                 ' line yields one empty field, which matches no command.
-                array_row = 0
-                For Each component In types
-                    array_row += 1
-                    ReDim Preserve real_code(array_row)
-                    real_code(array_row) = component
+                field_count = 0
+                For Each component In fields
+                    field_count += 1
+                    ReDim Preserve real_code(field_count)
+                    real_code(field_count) = component
                 Next
 
                 ' Commands match exactly and are case-sensitive, so surrounding spaces prevent a
@@ -122,8 +121,7 @@ Module Manual_Check
 
         Next ii
 
-        temp_regi = "Communication Finish!!"
-        MsgBox(temp_regi)
+        MsgBox("Communication Finish!!")
 
     End Sub
 

@@ -491,21 +491,21 @@ Module Default_main
 
     Public Sub dataset_20h()
         ' Bit n is DD(n+1) in PFM mode. For example, DD1 and DD3 on PFM give 1 + 4 = 5.
-        Dim array As Integer = 0
+        Dim reg_value As Integer = 0
 
         If Form1.Radio_dd4_pfm.Checked = True Then
-            array = array + 8
+            reg_value = reg_value + 8
         End If
         If Form1.Radio_dd3_pfm.Checked = True Then
-            array = array + 4
+            reg_value = reg_value + 4
         End If
         If Form1.Radio_dd2_pfm.Checked = True Then
-            array = array + 2
+            reg_value = reg_value + 2
         End If
         If Form1.Radio_dd1_pfm.Checked = True Then
-            array = array + 1
+            reg_value = reg_value + 1
         End If
-        Form1.Label_write_pfm.Text = dec2bin(array, 8)
+        Form1.Label_write_pfm.Text = dec2bin(reg_value, 8)
 
     End Sub
     ''' <summary>
@@ -515,14 +515,14 @@ Module Default_main
     ''' so it reads as Full PWM.
     ''' </summary>
     Public Sub dataset_20h_2() 'PFM===2byte
-        Dim index, index_dd1, index_dd2, index_dd3, index_dd4, count As Integer
+        Dim index, index_dd1, index_dd2, index_dd3, index_dd4, reg_value As Integer
 
         '---DD4---
-        count = 0
+        reg_value = 0
         For index_dd4 = 0 To n_dd4_pfm
             If Form1.Combo_dd4_pfm.Text = default_dd4_pfm(index_dd4) Then
                 ' index_dd4 is only 0 or 1 here, so this adds either 0 or 8.
-                count = count + 1 * 8 * index_dd4
+                reg_value = reg_value + 1 * 8 * index_dd4
                 Exit For
             End If
         Next
@@ -530,7 +530,7 @@ Module Default_main
         '---DD3---
         For index_dd3 = 0 To n_dd3_pfm
             If Form1.Combo_dd3_pfm.Text = default_dd3_pfm(index_dd3) Then
-                count = count + 1 * 4 * index_dd3
+                reg_value = reg_value + 1 * 4 * index_dd3
                 Exit For
             End If
         Next
@@ -538,7 +538,7 @@ Module Default_main
         '---DD2---
         For index_dd2 = 0 To n_dd2_pfm
             If Form1.Combo_dd2_pfm.Text = default_dd2_pfm(index_dd2) Then
-                count = count + 1 * 2 * index_dd2
+                reg_value = reg_value + 1 * 2 * index_dd2
                 Exit For
             End If
         Next
@@ -546,12 +546,12 @@ Module Default_main
         '---DD1---
         For index_dd1 = 0 To n_dd1_pfm
             If Form1.Combo_dd1_pfm.Text = default_dd1_pfm(index_dd1) Then
-                count = count + 1 * 1 * index_dd1
+                reg_value = reg_value + 1 * 1 * index_dd1
                 Exit For
             End If
         Next
 
-        Form1.Label_write_pfm.Text = dec2bin(count, 8)
+        Form1.Label_write_pfm.Text = dec2bin(reg_value, 8)
 
     End Sub
 
@@ -566,21 +566,21 @@ Module Default_main
         '--- DD2o dec48        DAC30  BIT4=1,BIT5=1  dec 0x20+0x10=48 -----------DAC RAM 0x30
         '--- DD3o -Nothing-    --------------------  0x00        =0 ------------------------
         '--- DD4o dec12        DAC31  BIT2=1,BIT3=1  dec 0x08+0x04=12 -----------DAC RAM 0x31
-        Dim array As Integer = 0
+        Dim reg_value As Integer = 0
 
         If Form1.Check_dd4_on.Checked = True Then
-            array = array + 8
+            reg_value = reg_value + 8
         End If
         If Form1.Check_dd3_on.Checked = True Then
-            array = array + 4
+            reg_value = reg_value + 4
         End If
         If Form1.Check_dd2_on.Checked = True Then
-            array = array + 2
+            reg_value = reg_value + 2
         End If
         If Form1.Check_dd1_on.Checked = True Then
-            array = array + 1
+            reg_value = reg_value + 1
         End If
-        Form1.Label_write_on.Text = dec2bin(array, 8)
+        Form1.Label_write_on.Text = dec2bin(reg_value, 8)
     End Sub
     ''' <summary>
     ''' Builds the variant list for whichever chip radio is checked and preselects an entry.
@@ -591,10 +591,10 @@ Module Default_main
     Public Sub default_type()
         Dim index, number As Integer
         Dim set_name As String
-        Dim MB_default_tupe_array() As String
+        Dim MB_default_type_array() As String
         ' For example, "413-07A" splits into {"413", "07A"}, and with mbselect2 checked that
         ' selects index 19.
-        MB_default_tupe_array = Split(MB_default_type, "-")
+        MB_default_type_array = Split(MB_default_type, "-")
 
         If Form1.Radio_mbselect1.Checked = True Then
             set_name = "S6AP412A"
@@ -620,9 +620,9 @@ Module Default_main
 
                 Form1.Combo_type_select.Items.Add(default_type_select(index))
             Next
-            If MB_default_tupe_array(0) = "412" Then
+            If MB_default_type_array(0) = "412" Then
                 For index = 0 To n_type
-                    If default_type_select(index) = MB_default_tupe_array(1) Then
+                    If default_type_select(index) = MB_default_type_array(1) Then
                         number = index
                     End If
                 Next
@@ -670,11 +670,11 @@ Module Default_main
             For index = 0 To n_type2
                 Form1.Combo_type_select2.Items.Add(default_type_select2(index))
             Next
-            If MB_default_tupe_array(0) = "413" Then
+            If MB_default_type_array(0) = "413" Then
                 For index = 0 To n_type2
                     ' Codes in the table are unique, so at most one index matches. No Exit For is
                     ' needed for correctness.
-                    If default_type_select2(index) = MB_default_tupe_array(1) Then
+                    If default_type_select2(index) = MB_default_type_array(1) Then
                         number = index
                     End If
                 Next
@@ -690,10 +690,10 @@ Module Default_main
     Public Sub old_default_type()
         Dim index As Integer
         Dim set_name As String
-        Dim MB_default_tupe_array() As String
+        Dim MB_default_type_array() As String
         Dim set_number As Integer
 
-        MB_default_tupe_array = Split(MB_default_type, "-")
+        MB_default_type_array = Split(MB_default_type, "-")
         set_name = "S6AP412A"
         If Form1.Radio_mbselect1.Checked = True Then
             set_name = "S6AP412A"
@@ -713,7 +713,7 @@ Module Default_main
             default_type_select(11) = set_name & "-0F8"
 
             set_number = 5
-            If MB_default_tupe_array(0) = "" Then '初回起動
+            If MB_default_type_array(0) = "" Then '初回起動
                 For index = 0 To n_type
                 Next
             End If

@@ -50,13 +50,13 @@ Module FM3_Control
     Public Function i2c_read_w1(ByVal slave As String, ByVal REG As String)
 
         Dim s_loc As Integer
-        Dim returnstring, returnstringA, returnstringB As String
+        Dim returnstring, ack_bits, data_bits As String
 
         Dim read_data As String = ""
         Dim sleeptime As Integer = 200
         Dim sendstring As String
-        returnstringB = ""
-        returnstringA = ""
+        data_bits = ""
+        ack_bits = ""
         read_data = ""
         sendstring = "R" + UCase(slave) + UCase(REG)
         init_open()
@@ -72,18 +72,18 @@ Module FM3_Control
             s_loc = InStr(read_data, "Data") + 5
             ' Skips the five characters of "Data" plus one and two more, then takes two hex
             ' digits; hex2bin pads them to 8 bits.
-            returnstringB = Mid(read_data, s_loc + 2, 2)
+            data_bits = Mid(read_data, s_loc + 2, 2)
 
-            returnstringB = hex2bin(returnstringB, 8)
+            data_bits = hex2bin(data_bits, 8)
 
         End If
 
         If InStr(read_data, "ACK:") <> 0 Then
             s_loc = InStr(read_data, "ACK:") + 4
-            returnstringA = Mid(read_data, s_loc, 3)
+            ack_bits = Mid(read_data, s_loc, 3)
         End If
 
-        returnstring = returnstringB + "," + returnstringA
+        returnstring = data_bits + "," + ack_bits
 
         Return returnstring
     End Function
@@ -164,26 +164,26 @@ Module FM3_Control
 
     Public Sub firm_check()
         Dim read_data As String = ""
-        Dim firmversion, firmdata As String
-        Dim str1, str2 As Integer
-        Dim tmp_int As Integer
-        firmversion = ""
+        Dim firm_date, firm_ver As String
+        Dim date_pos, ver_posf As Integer
+        Dim ver_pos As Integer
+        firm_date = ""
         init_open()
         ComPortControl.Write("IDN?")
         Sleep(200)
-        ComPortControl.Read(firmversion)
+        ComPortControl.Read(read_data)
 
 
         ComPortControl.Write("VER?")
         Sleep(200)
         ComPortControl.Read(read_data)
         If read_data Like "*Ver?*(*)*" Then
-            tmp_int = InStr(read_data, "Ver") + 4
-            str1 = InStr(read_data, "(")
-            str2 = InStr(read_data, ")")
-            firmdata = Mid(read_data, tmp_int, str1 - tmp_int)
-            firmversion = Mid(read_data, str1 + 1, str2 - (str1 + 1))
-            Form1.Label_firm_version.Text = "Firmware : " + firmdata + " (" + firmversion + ")"
+            ver_pos = InStr(read_data, "Ver") + 4
+            date_pos = InStr(read_data, "(")
+            ver_posf = InStr(read_data, ")")
+            firm_ver = Mid(read_data, ver_pos, date_pos - ver_pos)
+            firm_date = Mid(read_data, date_pos + 1, ver_posf - (date_pos + 1))
+            Form1.Label_firm_version.Text = "Firmware : " + firm_ver + " (" + firm_date + ")"
 
         End If
         ' This check runs on the label text even when the version reply did not update it.
@@ -205,12 +205,12 @@ Module FM3_Control
         com_select = Val(Mid(Form1.Combo_comport.Text, temp_port1 + 3, temp_port2 - (temp_port1 + 3)))
     End Sub
     Public Sub com_port()
-        Dim str1 As Object
+        Dim strComrText As Object
         Dim objItem, colItems, objWMIService, objWMI As System.Object
         Dim suggested_port As String = ""
         ' Holds 9999 until a port is selected from the list.
         com_select = 9999
-        str1 = ""
+        strComrText = ""
         objWMI = CreateObject("WbemScripting.SWbemLocator")
         objWMIService = objWMI.ConnectServer
 
@@ -227,7 +227,7 @@ Module FM3_Control
                 suggested_port = objItem.Caption
             End If
 
-            str1 = str1 & "NAME      : " & CStr(objItem.Caption) & _
+            strComrText = strComrText & "NAME      : " & CStr(objItem.Caption) & _
             vbCrLf & "Device-ID : " & CStr(objItem.DeviceID) & _
             vbCrLf & "Type      : " & objItem.ProviderType & _
             vbCrLf & vbCrLf
@@ -255,10 +255,10 @@ Module FM3_Control
     End Function
 
     Public Sub init_open()
-        Dim str As String
+        Dim port_name As String
         ' The port is opened again before every command.
-        str = "COM" & com_select
-        If Not ComPortControl.Open(str) Then
+        port_name = "COM" & com_select
+        If Not ComPortControl.Open(port_name) Then
             bflag = True
         End If
         Exit Sub

@@ -221,7 +221,7 @@ Partial Public Class Form1
 
 
     'Disable checkbox
-    Private Sub Check_adsel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_addsel.CheckedChanged
+    Private Sub Check_addsel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_addsel.CheckedChanged
         ' The two slave strings differ only in the last bit: checked gives 1 and unchecked gives
         ' 0. Between them the two tests cover both states, so every change writes the label
         ' exactly once.
@@ -392,7 +392,7 @@ Partial Public Class Form1
         Combo_type_select2.Visible = True
         Label38.Visible = True
 
-        ' Unchecking before disabling raises Check_adsel_CheckedChanged, which sets Label_slave to
+        ' Unchecking before disabling raises Check_addsel_CheckedChanged, which sets Label_slave to
         ' 0101100. This variant therefore keeps that address and the user cannot change it.
         Check_addsel.Checked = False
         Check_addsel.Enabled = False

@@ -5,23 +5,23 @@ Public Class Form4
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
     Dim files As String()
-    Dim strdata1, strdata2 As String
+    Dim file_name, extension As String
     files = file_search(Text_search_path.Text)
     searched_path = Text_search_path.Text
     Dim searchHitIndex As Integer
     Dim LenString As Integer
     ListBox1.Items.Clear()
-    For Each data0 As String In files
+    For Each file_path As String In files
         ' Keeps the text after the last directory separator. For example, "C:\work\a.dat" gives 8,
         ' so Mid returns "a.dat".
-        searchHitIndex = InStrRev(data0, Path.DirectorySeparatorChar)
-        LenString = Len(data0)
+        searchHitIndex = InStrRev(file_path, Path.DirectorySeparatorChar)
+        LenString = Len(file_path)
 
-        strdata1 = (Mid(data0, searchHitIndex + 1, Len(data0) - searchHitIndex))
-        strdata2 = Strings.Right(strdata1, 4)
+        file_name = (Mid(file_path, searchHitIndex + 1, Len(file_path) - searchHitIndex))
+        extension = Strings.Right(file_name, 4)
         ' The match is case-sensitive, so ".DAT" files are not listed.
-        If strdata2 = ".dat" Then
-            ListBox1.Items.Add(strdata1)
+        If extension = ".dat" Then
+            ListBox1.Items.Add(file_name)
         End If
 
     Next

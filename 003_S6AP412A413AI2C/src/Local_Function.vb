@@ -182,15 +182,15 @@ Module Local_Function
     Public OS_Platform As String
 
     Public Function check_OSInfo() As String
-        Dim NiceModule As String
+        Dim os_info As String
 
-        NiceModule = My.Computer.Info.OSPlatform
+        os_info = My.Computer.Info.OSPlatform
 
-        NiceModule = My.Computer.Info.OSVersion
+        os_info = My.Computer.Info.OSVersion
 
-        NiceModule = My.Computer.Info.OSFullName
+        os_info = My.Computer.Info.OSFullName
 
-        Return NiceModule
+        Return os_info
 
     End Function
 

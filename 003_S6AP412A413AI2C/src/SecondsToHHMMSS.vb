@@ -7,17 +7,17 @@ Public Module SecondsToHHMMSS
     ' Output : 
     ' -----------------------------------------------------
     Sub sub_time()
-        Dim str As String
-        Dim str2 As String
-        Dim val As Integer
+        Dim temp_time As String
+        Dim ticks_time As String
+        Dim time_value As Integer
         Dim time1 As DateTime = DateTime.Parse("08:10")
 
         '整数からTimeSpan構造体作成
-        val = 1000
+        time_value = 1000
         ' 1000 seconds is normalized into minutes and seconds and prints "00:16:40".
-        Dim span As New TimeSpan(0, 0, val)
-        str = span.ToString()
-        Console.WriteLine(str)
+        Dim span As New TimeSpan(0, 0, time_value)
+        temp_time = span.ToString()
+        Console.WriteLine(temp_time)
 
 
         '時刻でもタイバミング方式でも時刻は24時間まで正規化（それ以上は繰り上がるので注意）
@@ -30,11 +30,11 @@ Public Module SecondsToHHMMSS
         Console.WriteLine(span)
 
         '経過時間
-        val = System.Environment.TickCount                              ' System.Environment.TickCountプロパティを使って
+        time_value = System.Environment.TickCount                       ' System.Environment.TickCountプロパティを使って
         ' The fifth argument is milliseconds. Example: 90061001 prints "1.01:01:01.0010000".
-        span = New TimeSpan(0, 0, 0, 0, val)                            ' system.Environment.TickCount プロパティ値を元にTimeSpanオブジェクトを生成。
-        str2 = span.ToString()                                          ' 日数と時刻両方のコロン区切り表記に変換する関数 ToString
-        Console.WriteLine(str2)
+        span = New TimeSpan(0, 0, 0, 0, time_value)                     ' system.Environment.TickCount プロパティ値を元にTimeSpanオブジェクトを生成。
+        ticks_time = span.ToString()                                    ' 日数と時刻両方のコロン区切り表記に変換する関数 ToString
+        Console.WriteLine(ticks_time)
 
 
     End Sub
