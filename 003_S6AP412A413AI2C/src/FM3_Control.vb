@@ -14,11 +14,9 @@ Module FM3_Control
     Public Function i2c_write_w1(ByVal slave As String, ByVal REG As String, ByVal data1 As String)
 
         Dim s_loc As Integer
-        Dim tmp_width As String = ""
         Dim returnstring As String
 
         Dim read_data As String = ""
-        tmp_width = ""
         Dim sleeptime As Integer = 200
         Dim sendstring As String
         ' Fields are joined with no separator, so their widths alone mark where each one ends.
@@ -126,7 +124,6 @@ Module FM3_Control
         End If
 
 
-        Exit Sub
     End Sub
 
     ''' <summary>
@@ -159,7 +156,6 @@ Module FM3_Control
             Sleep(blink_time)
         Next
 
-        Exit Sub
     End Sub
 
     Public Sub firm_check()
@@ -191,7 +187,6 @@ Module FM3_Control
             MsgBox("FM3 Communication Error !")
         End If
 
-        Exit Sub
     End Sub
     Public Sub com_port_select()
         Dim temp_com As String
@@ -261,6 +256,5 @@ Module FM3_Control
         If Not ComPortControl.Open(port_name) Then
             bflag = True
         End If
-        Exit Sub
     End Sub
 End Module
