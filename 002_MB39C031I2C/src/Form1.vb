@@ -318,7 +318,8 @@ Public Class Form1
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        ' com_port sets com_select to 9999 first, so the firmware check runs only for a port it finds.
+        ' com_port sets com_select to 9999 first, so the firmware check runs only for a port it
+        ' finds.
         FM3_Control.com_port()
         If FM3_Control.com_select <> 9999 Then FM3_Control.firm_check()
     End Sub

@@ -163,7 +163,6 @@ Module FM3_Control
         Dim firm_date, firm_ver As String
         Dim date_pos, ver_posf As Integer
         Dim ver_pos As Integer
-        firm_date = ""
         init_open()
         ComPortControl.Write("IDN?")
         Sleep(200)
